@@ -1,0 +1,100 @@
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts the program as My.Application starts it, on an STA thread of its own, and lets a test
+''' drive it from outside: Act runs on the program's thread, Post starts there what opens a modal
+''' window, and the Answer functions reply to MsgBox, InputBox and the file dialogs.
+''' </summary>
+Friend Class ProgramRun
+    Implements IDisposable
+
+    Private ReadOnly thread As Thread
+    Friend ReadOnly Main As Main
+
+    Public Sub New()
+        thread = New Thread(Sub() GetType(Main).Assembly.EntryPoint.Invoke(Nothing, New Object() {New String() {}}))
+        thread.SetApartmentState(ApartmentState.STA)
+        thread.Start()
+        Main = WaitFor(Function() Application.OpenForms.OfType(Of Main).FirstOrDefault(Function(f) f.IsHandleCreated AndAlso f.Visible))
+    End Sub
+
+    ''' <summary>Polls f until it gives something, for 20 seconds at most.</summary>
+    Friend Shared Function WaitFor(Of T)(ByVal f As Func(Of T)) As T
+        Dim limit As Date = Now.AddSeconds(20)
+        Do
+            Dim found As T = f()
+            If found IsNot Nothing AndAlso Not found.Equals(False) Then Return found
+            If Now > limit Then Throw New TimeoutException("Nothing came: " & f.Method.Name)
+            Thread.Sleep(50)
+        Loop
+    End Function
+
+    Friend Function Act(Of T)(ByVal f As Func(Of T)) As T
+        Return CType(Main.Invoke(f), T)
+    End Function
+
+    Friend Sub Act(ByVal a As Action)
+        Main.Invoke(a)
+    End Sub
+
+    Friend Sub Post(ByVal a As Action)
+        Main.BeginInvoke(a)
+    End Sub
+
+    ''' <summary>Waits for an open window of the program's that fits, and gives it.</summary>
+    Friend Function Window(Of T As Form)(Optional ByVal fits As Func(Of T, Boolean) = Nothing) As T
+        Return WaitFor(Function() Act(Function() Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible AndAlso (fits Is Nothing OrElse fits(f)))))
+    End Function
+
+    ''' <summary>Waits for a MsgBox, clicks the button that reads button, and gives the message.</summary>
+    Friend Function AnswerMsgBox(ByVal button As String) As String
+        Dim box As Form = Window(Of Form)(Function(f) f.GetType().Name = "MessageBoxForm")
+        Return Act(Function()
+                       Dim text As String = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+                       box.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
+                       Return text
+                   End Function)
+    End Function
+
+    ''' <summary>Waits for an InputBox, types answer into it and clicks OK; gives the prompt.</summary>
+    Friend Function AnswerInputBox(ByVal answer As String) As String
+        Dim box As Form = Window(Of Form)(Function(f) f.GetType() Is GetType(Form) AndAlso f.Controls.OfType(Of TextBox).Any)
+        Return Act(Function()
+                       box.Controls.OfType(Of TextBox).First().Text = answer
+                       box.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                       Return box.Controls.OfType(Of Label).First().Text
+                   End Function)
+    End Function
+
+    ''' <summary>Waits for a file or folder dialog of the program's to open, and answers it.</summary>
+    Friend Sub AnswerDialog(ByVal dialog As CommonDialog, ByVal ok As Boolean, Optional ByVal fileName As String = Nothing)
+        Dim flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim field = Function(name As String) As Object
+                        Dim t As Type = dialog.GetType()
+                        Do While t.GetField(name, flags) Is Nothing
+                            t = t.BaseType
+                        Loop
+                        Return t.GetField(name, flags).GetValue(dialog)
+                    End Function
+        WaitFor(Function() Act(Function() CType(field("form"), Form).Visible))
+        Act(Sub()
+                If Not ok Then
+                    CType(field("cancelButton"), Button).PerformClick()
+                ElseIf TypeOf dialog Is FolderBrowserDialog Then
+                    CType(field("okButton"), Button).PerformClick()
+                Else
+                    CType(field("fileNameComboBox"), ComboBox).Text = fileName
+                    CType(field("openSaveButton"), Button).PerformClick()
+                End If
+            End Sub)
+    End Sub
+
+    ''' <summary>Closes the main window and waits for the program to end.</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If thread.IsAlive Then Post(Sub() Main.Close())
+        thread.Join(20000)
+    End Sub
+End Class
