@@ -15,10 +15,11 @@ Friend Class ProgramRun
     Friend ReadOnly Main As Main
 
     Public Sub New()
+        Dim earlier As List(Of Main) = Application.OpenForms.OfType(Of Main).ToList()
         thread = New Thread(Sub() GetType(Main).Assembly.EntryPoint.Invoke(Nothing, New Object() {New String() {}}))
         thread.SetApartmentState(ApartmentState.STA)
         thread.Start()
-        Main = WaitFor(Function() Application.OpenForms.OfType(Of Main).FirstOrDefault(Function(f) f.IsHandleCreated AndAlso f.Visible))
+        Main = WaitFor(Function() Application.OpenForms.OfType(Of Main).FirstOrDefault(Function(f) f.IsHandleCreated AndAlso f.Visible AndAlso Not earlier.Contains(f)))
     End Sub
 
     ''' <summary>Polls f until it gives something, for 20 seconds at most.</summary>
@@ -44,6 +45,24 @@ Friend Class ProgramRun
         Main.BeginInvoke(a)
     End Sub
 
+    ''' <summary>Clicks a control as a user does; run it on the program's thread.</summary>
+    Friend Shared Sub Click(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Presses a key on the main window; run it on the program's thread.</summary>
+    Friend Sub Key(ByVal keyData As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, New Object() {New KeyEventArgs(keyData)})
+    End Sub
+
+    ''' <summary>Moves the mouse onto a control and off it again; gives its colour while on it.</summary>
+    Friend Shared Function Hover(ByVal c As Control) As Drawing.Color
+        Dim flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        GetType(Control).GetMethod("OnMouseEnter", flags).Invoke(c, New Object() {EventArgs.Empty})
+        Hover = c.BackColor
+        GetType(Control).GetMethod("OnMouseLeave", flags).Invoke(c, New Object() {EventArgs.Empty})
+    End Function
+
     ''' <summary>Waits for an open window of the program's that fits, and gives it.</summary>
     Friend Function Window(Of T As Form)(Optional ByVal fits As Func(Of T, Boolean) = Nothing) As T
         Return WaitFor(Function() Act(Function() Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible AndAlso (fits Is Nothing OrElse fits(f)))))
@@ -51,10 +70,10 @@ Friend Class ProgramRun
 
     ''' <summary>Waits for a MsgBox, clicks the button that reads button, and gives the message.</summary>
     Friend Function AnswerMsgBox(ByVal button As String) As String
-        Dim box As Form = Window(Of Form)(Function(f) f.GetType().Name = "MessageBoxForm")
+        Dim box As Form = Window(Of Form)(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Controls.OfType(Of Button).Any(Function(b) b.Text = button))
         Return Act(Function()
                        Dim text As String = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
-                       box.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
+                       box.Controls.OfType(Of Button).First(Function(b) b.Text = button).PerformClick()
                        Return text
                    End Function)
     End Function
@@ -92,9 +111,30 @@ Friend Class ProgramRun
             End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Finds over the listed folders and files as a user does (rbFF, then Find Now!) and gives the
+    ''' Result window once it shows.
+    ''' </summary>
+    Friend Function FindIn(ByVal ParamArray entries() As String) As Result
+        Act(Sub()
+                Main.lbFF.Items.Clear()
+                Main.lbFF.Items.AddRange(entries)
+                Main.rbFF.Checked = True
+            End Sub)
+        Post(Sub() Click(Main.lFind))
+        Return Window(Of Result)()
+    End Function
+
+    ''' <summary>The rows a Result window shows, each as "name|folder|size", green ones marked "+".</summary>
+    Friend Function Rows(ByVal r As Result) As String()
+        Return Act(Function() r.tlv.Items.Cast(Of ListViewItem).Select(Function(l) _
+            l.Text & "|" & l.SubItems(1).Text & "|" & l.SubItems(2).Text & If(l.ForeColor = Drawing.Color.FromArgb(0, 153, 0), "+", "")).ToArray())
+    End Function
+
     ''' <summary>Closes the main window and waits for the program to end.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        If thread.IsAlive Then Post(Sub() Main.Close())
+        ' A test that closed the program itself leaves no window to close.
+        If Not Main.IsDisposed AndAlso Main.IsHandleCreated Then Post(Sub() Main.Close())
         thread.Join(20000)
     End Sub
 End Class

@@ -1,0 +1,100 @@
+Public Class FindTests
+    Public Sub New()
+        My.Settings.subfolders = True
+        My.Settings.hidden = True
+        My.Settings.exclude = "|"
+    End Sub
+
+    <Fact>
+    Public Sub FindShowsIdenticalFilesGroupedLargestFirst()
+        Using folder As New AudioFolder(), run As New ProgramRun()
+            Dim r As Result = run.FindIn(folder.Path)
+            Dim copy As String = Path.Combine(folder.Path, "copy")
+            Assert.Equal({"b.wav|" & folder.Path & "|20 KB", "b2.wav|" & folder.Path & "|20 KB",
+                          "a.mp3|" & folder.Path & "|2 KB+", "a.mp3|" & copy & "|2 KB+"}, run.Rows(r))
+            Assert.Equal("45 KB for 7 Files in 2 Folders", run.Act(Function() r.lSScanned.Text))
+            Assert.Equal("43 KB for 4 Duplicate Audio in 2 Groups", run.Act(Function() r.lSFound.Text))
+            Assert.Equal("43 KB for 4 Duplicate Audio in 2 Groups", run.Act(Function() r.lSFiltered.Text))
+            Assert.Matches("^Did All Above in \d Seconds?$", run.Act(Function() r.lSDone.Text))
+            run.Act(Sub() r.Close())
+            Assert.Equal("S", run.Act(Function() run.Main.lFind.Tag.ToString))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FilterBoxesHideAndShowRowsBySize()
+        Using folder As New AudioFolder(), run As New ProgramRun()
+            Dim r As Result = run.FindIn(folder.Path)
+            Dim all As String() = run.Rows(r)
+            run.Act(Sub() r.cbSS.Checked = False)
+            Assert.Equal(all.Skip(2), run.Rows(r))
+            Assert.Equal("4 KB for 2 Duplicate Audio in 1 Group", run.Act(Function() r.lSFiltered.Text))
+            run.Act(Sub() r.cbSS.Checked = True)
+            Assert.Equal(all, run.Rows(r))
+            run.Act(Sub() r.cbSA.Checked = False)
+            Assert.Empty(run.Rows(r))
+            Assert.Equal("0 Byte for 0 Duplicate Audio in 0 Group", run.Act(Function() r.lSFiltered.Text))
+            run.Act(Sub() r.cbSA.Checked = True)
+            Assert.Equal(all, run.Rows(r))
+            run.Act(Sub() r.Close())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EmptySelectionsAreRefused()
+        Using run As New ProgramRun()
+            run.Act(Sub() run.Main.rbSpecify.Checked = True)
+            run.Post(Sub() ProgramRun.Click(run.Main.lFind))
+            Assert.Equal("Please select the drive(s) to find.", run.AnswerMsgBox("OK"))
+            run.Act(Sub() run.Main.rbFF.Checked = True)
+            run.Post(Sub() run.Key(Keys.F5))
+            Assert.Equal("Please select the folder(s) / file(s) to find.", run.AnswerMsgBox("OK"))
+            run.Act(Sub()
+                        run.Main.cbAll.Checked = True
+                        run.Main.cbAll.Checked = False
+                    End Sub)
+            run.Post(Sub() ProgramRun.Click(run.Main.lFind))
+            Assert.Equal("Please select the type(s) to find.", run.AnswerMsgBox("OK"))
+            Assert.Equal("S", run.Act(Function() run.Main.lFind.Tag.ToString))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StopEndsTheFindBeforeTheNextListedItem()
+        Using folder As New AudioFolder(), other As New AudioFolder(), run As New ProgramRun()
+            run.Act(Sub()
+                        scannedFiles = 0
+                        run.Main.lbFF.Items.AddRange({folder.Path, other.Path})
+                        run.Main.rbFF.Checked = True
+                    End Sub)
+            ' lVirtual starts a find when none runs; F6 is taken while the find scans.
+            run.Post(Sub() ProgramRun.Click(run.Main.lVirtual))
+            run.Post(Sub() run.Key(Keys.F6))
+            ProgramRun.WaitFor(Function() run.Act(Function() scannedFiles > 0 AndAlso run.Main.pDrives.Enabled))
+            Assert.Equal("S", run.Act(Function() run.Main.lFind.Tag.ToString))
+            ' The stop is seen as the subfolder's scan starts, so only the first folder's own files count.
+            Assert.Equal(6, scannedFiles)
+            Assert.False(run.Act(Function() Application.OpenForms.OfType(Of Result).Any(Function(f) f.Visible)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ClosingDuringAFindAsksAndOnlyYesCloses()
+        Using folder As New AudioFolder(), run As New ProgramRun()
+            run.Act(Sub()
+                        run.Main.lbFF.Items.Add(folder.Path)
+                        run.Main.rbFF.Checked = True
+                    End Sub)
+            run.Post(Sub() ProgramRun.Click(run.Main.lFind))
+            run.Post(Sub() run.Main.Close())
+            Assert.StartsWith("SytaVex Duplicate MP3 Finder is finding", run.AnswerMsgBox("No"))
+            Dim r As Result = run.Window(Of Result)()
+            run.Act(Sub() r.Close())
+            Assert.True(run.Act(Function() run.Main.Visible))
+            run.Post(Sub() ProgramRun.Click(run.Main.lFind))
+            run.Post(Sub() run.Main.Close())
+            run.AnswerMsgBox("Yes")
+            ProgramRun.WaitFor(Function() Application.OpenForms.OfType(Of Main).Count = 0)
+        End Using
+    End Sub
+End Class
