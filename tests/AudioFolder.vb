@@ -8,7 +8,6 @@ Friend Class AudioFolder
     Friend ReadOnly Path As String = IO.Path.Combine(IO.Path.GetTempPath(), "dmf-" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
-        Directory.CreateDirectory(IO.Path.Combine(Path, "copy"))
         Write("b.wav", 20000, 1)
         Write("b2.wav", 20000, 1)
         Write("a.mp3", 2000, 2)
@@ -25,6 +24,7 @@ Friend Class AudioFolder
             bytes(i) = CByte((i * seed + seed) Mod 251)
         Next
         Dim file As String = IO.Path.Combine(Path, name)
+        Directory.CreateDirectory(IO.Path.GetDirectoryName(file))
         IO.File.WriteAllBytes(file, bytes)
         Return file
     End Function

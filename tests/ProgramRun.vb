@@ -18,6 +18,7 @@ Friend Class ProgramRun
         Dim earlier As List(Of Main) = Application.OpenForms.OfType(Of Main).ToList()
         thread = New Thread(Sub() GetType(Main).Assembly.EntryPoint.Invoke(Nothing, New Object() {New String() {}}))
         thread.SetApartmentState(ApartmentState.STA)
+        thread.IsBackground = True
         thread.Start()
         Main = WaitFor(Function() Application.OpenForms.OfType(Of Main).FirstOrDefault(Function(f) f.IsHandleCreated AndAlso f.Visible AndAlso Not earlier.Contains(f)))
     End Sub
@@ -133,8 +134,10 @@ Friend Class ProgramRun
 
     ''' <summary>Closes the main window and waits for the program to end.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        ' A test that closed the program itself leaves no window to close.
-        If Not Main.IsDisposed AndAlso Main.IsHandleCreated Then Post(Sub() Main.Close())
+        ' Where a test closed the main window during a find, Mono's DoEvents has taken the message
+        ' that ends the program's loop, so its thread is left as it is.
+        If Main.IsDisposed Then Return
+        Post(Sub() Main.Close())
         thread.Join(20000)
     End Sub
 End Class
