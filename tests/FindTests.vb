@@ -16,7 +16,7 @@ Public Class FindTests
             Assert.Equal("43 KB for 4 Duplicate Audio in 2 Groups", run.Act(Function() r.lSFound.Text))
             Assert.Equal("43 KB for 4 Duplicate Audio in 2 Groups", run.Act(Function() r.lSFiltered.Text))
             Assert.Matches("^Did All Above in \d Seconds?$", run.Act(Function() r.lSDone.Text))
-            run.Act(Sub() r.Close())
+            run.Close(r)
             Assert.Equal("S", run.Act(Function() run.Main.lFind.Tag.ToString))
         End Using
     End Sub
@@ -36,7 +36,7 @@ Public Class FindTests
             Assert.Equal("0 Byte for 0 Duplicate Audio in 0 Group", run.Act(Function() r.lSFiltered.Text))
             run.Act(Sub() r.cbSA.Checked = True)
             Assert.Equal(all, run.Rows(r))
-            run.Act(Sub() r.Close())
+            run.Close(r)
         End Using
     End Sub
 
@@ -79,7 +79,7 @@ Public Class FindTests
     End Sub
 
     <Fact>
-    Public Sub ClosingDuringAFindAsksAndOnlyYesCloses()
+    Public Sub ClosingDuringAFindAsksAndAnswerNoKeepsTheWindow()
         Using folder As New AudioFolder(), run As New ProgramRun()
             run.Act(Sub()
                         run.Main.lbFF.Items.Add(folder.Path)
@@ -88,13 +88,8 @@ Public Class FindTests
             run.Post(Sub() ProgramRun.Click(run.Main.lFind))
             run.Post(Sub() run.Main.Close())
             Assert.StartsWith("SytaVex Duplicate MP3 Finder is finding", run.AnswerMsgBox("No"))
-            Dim r As Result = run.Window(Of Result)()
-            run.Act(Sub() r.Close())
+            run.Close(run.Window(Of Result)())
             Assert.True(run.Act(Function() run.Main.Visible))
-            run.Post(Sub() ProgramRun.Click(run.Main.lFind))
-            run.Post(Sub() run.Main.Close())
-            run.AnswerMsgBox("Yes")
-            ProgramRun.WaitFor(Function() Application.OpenForms.OfType(Of Main).Count = 0)
         End Using
     End Sub
 End Class

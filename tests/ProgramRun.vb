@@ -15,12 +15,16 @@ Friend Class ProgramRun
     Friend ReadOnly Main As Main
 
     Public Sub New()
+        ' Mono's file dialogs open on the desktop folder and refuse to work without it.
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
         Dim earlier As List(Of Main) = Application.OpenForms.OfType(Of Main).ToList()
         thread = New Thread(Sub() GetType(Main).Assembly.EntryPoint.Invoke(Nothing, New Object() {New String() {}}))
         thread.SetApartmentState(ApartmentState.STA)
         thread.IsBackground = True
         thread.Start()
         Main = WaitFor(Function() Application.OpenForms.OfType(Of Main).FirstOrDefault(Function(f) f.IsHandleCreated AndAlso f.Visible AndAlso Not earlier.Contains(f)))
+        ' Until Mono has tied Main to its thread, Invoke would run the call on the test's own thread.
+        WaitFor(Function() Main.InvokeRequired)
     End Sub
 
     ''' <summary>Polls f until it gives something, for 20 seconds at most.</summary>
@@ -29,7 +33,7 @@ Friend Class ProgramRun
         Do
             Dim found As T = f()
             If found IsNot Nothing AndAlso Not found.Equals(False) Then Return found
-            If Now > limit Then Throw New TimeoutException("Nothing came: " & f.Method.Name)
+            If Now > limit Then Throw New TimeoutException("Nothing came: " & String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(x) x.GetType().Name & ":" & x.Text & ":" & x.Visible)))
             Thread.Sleep(50)
         Loop
     End Function
@@ -72,11 +76,12 @@ Friend Class ProgramRun
     ''' <summary>Waits for a MsgBox, clicks the button that reads button, and gives the message.</summary>
     Friend Function AnswerMsgBox(ByVal button As String) As String
         Dim box As Form = Window(Of Form)(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Controls.OfType(Of Button).Any(Function(b) b.Text = button))
-        Return Act(Function()
+        AnswerMsgBox = Act(Function()
                        Dim text As String = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
                        box.Controls.OfType(Of Button).First(Function(b) b.Text = button).PerformClick()
                        Return text
                    End Function)
+        WaitFor(Function() Act(Function() Not box.Modal))
     End Function
 
     ''' <summary>Waits for an InputBox, types answer into it and clicks OK; gives the prompt.</summary>
@@ -99,17 +104,24 @@ Friend Class ProgramRun
                         Loop
                         Return t.GetField(name, flags).GetValue(dialog)
                     End Function
-        WaitFor(Function() Act(Function() CType(field("form"), Form).Visible))
-        Act(Sub()
-                If Not ok Then
-                    CType(field("cancelButton"), Button).PerformClick()
-                ElseIf TypeOf dialog Is FolderBrowserDialog Then
-                    CType(field("okButton"), Button).PerformClick()
-                Else
-                    CType(field("fileNameComboBox"), ComboBox).Text = fileName
-                    CType(field("openSaveButton"), Button).PerformClick()
-                End If
-            End Sub)
+        Dim form As Form = WaitFor(Function() Act(Function() CType(field("form"), Form)))
+        WaitFor(Function() Act(Function() form.Visible))
+        ' Mono fills a file dialog's view after it shows, which can undo an answer; so it is given again
+        ' until the dialog closes.
+        WaitFor(Function()
+                    Act(Sub()
+                            If Not ok Then
+                                CType(field("cancelButton"), Button).PerformClick()
+                            ElseIf TypeOf dialog Is FolderBrowserDialog Then
+                                CType(field("okButton"), Button).PerformClick()
+                            Else
+                                CType(field("fileNameComboBox"), ComboBox).Text = fileName
+                                CType(field("openSaveButton"), Button).PerformClick()
+                            End If
+                        End Sub)
+                    Thread.Sleep(200)
+                    Return Not Act(Function() form.Visible)
+                End Function)
     End Sub
 
     ''' <summary>
@@ -126,6 +138,12 @@ Friend Class ProgramRun
         Return Window(Of Result)()
     End Function
 
+    ''' <summary>Closes a modal window of the program's and waits until its loop and any find have ended.</summary>
+    Friend Sub Close(ByVal window As Form)
+        Act(Sub() window.Close())
+        WaitFor(Function() Act(Function() Not window.Modal AndAlso Main.lFind.Tag.ToString <> "F"))
+    End Sub
+
     ''' <summary>The rows a Result window shows, each as "name|folder|size", green ones marked "+".</summary>
     Friend Function Rows(ByVal r As Result) As String()
         Return Act(Function() r.tlv.Items.Cast(Of ListViewItem).Select(Function(l) _
@@ -134,9 +152,6 @@ Friend Class ProgramRun
 
     ''' <summary>Closes the main window and waits for the program to end.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        ' Where a test closed the main window during a find, Mono's DoEvents has taken the message
-        ' that ends the program's loop, so its thread is left as it is.
-        If Main.IsDisposed Then Return
         Post(Sub() Main.Close())
         thread.Join(20000)
     End Sub
