@@ -60,17 +60,20 @@ Friend Class ProgramRun
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, New Object() {New KeyEventArgs(keyData)})
     End Sub
 
-    ''' <summary>Moves the mouse onto a control and off it again; gives its colour while on it.</summary>
-    Friend Shared Function Hover(ByVal c As Control) As Drawing.Color
+    ''' <summary>Moves the mouse onto a control and off it again; gives the colours watched takes on and off it.</summary>
+    Friend Shared Function Hover(ByVal c As Control, ByVal watched As Control) As Drawing.Color()
         Dim flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
         GetType(Control).GetMethod("OnMouseEnter", flags).Invoke(c, New Object() {EventArgs.Empty})
-        Hover = c.BackColor
+        Dim colourOn As Drawing.Color = watched.BackColor
         GetType(Control).GetMethod("OnMouseLeave", flags).Invoke(c, New Object() {EventArgs.Empty})
+        Return {colourOn, watched.BackColor}
     End Function
 
     ''' <summary>Waits for an open window of the program's that fits, and gives it.</summary>
     Friend Function Window(Of T As Form)(Optional ByVal fits As Func(Of T, Boolean) = Nothing) As T
-        Return WaitFor(Function() Act(Function() Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible AndAlso (fits Is Nothing OrElse fits(f)))))
+        Window = WaitFor(Function() Act(Function() Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible AndAlso (fits Is Nothing OrElse fits(f)))))
+        ' Mono shows a modal window a second time as its loop starts, which runs VisibleChanged again.
+        Thread.Sleep(200)
     End Function
 
     ''' <summary>Waits for a MsgBox, clicks the button that reads button, and gives the message.</summary>
@@ -139,8 +142,8 @@ Friend Class ProgramRun
     End Function
 
     ''' <summary>Closes a modal window of the program's and waits until its loop and any find have ended.</summary>
-    Friend Sub Close(ByVal window As Form)
-        Act(Sub() window.Close())
+    Friend Sub Close(ByVal window As Form, Optional ByVal button As Button = Nothing)
+        Act(Sub() If button Is Nothing Then window.Close() Else button.PerformClick())
         WaitFor(Function() Act(Function() Not window.Modal AndAlso Main.lFind.Tag.ToString <> "F"))
     End Sub
 
