@@ -55,6 +55,11 @@ Friend Class ProgramRun
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, New Object() {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Chooses an item of one of the main window's menus; run it on the program's thread.</summary>
+    Friend Shared Sub Choose(ByVal item As ToolStripItem)
+        GetType(ToolStrip).GetMethod("OnItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(item.Owner, New Object() {New ToolStripItemClickedEventArgs(item)})
+    End Sub
+
     ''' <summary>Presses a key on the main window; run it on the program's thread.</summary>
     Friend Sub Key(ByVal keyData As Keys)
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, New Object() {New KeyEventArgs(keyData)})
@@ -84,7 +89,14 @@ Friend Class ProgramRun
                        box.Controls.OfType(Of Button).First(Function(b) b.Text = button).PerformClick()
                        Return text
                    End Function)
-        WaitFor(Function() Act(Function() Not box.Modal))
+        ' The answer may have ended the program, and Main with it.
+        WaitFor(Function()
+                    Try
+                        Return Act(Function() Not box.Modal)
+                    Catch ex As InvalidOperationException
+                        Return Main.IsDisposed
+                    End Try
+                End Function)
     End Function
 
     ''' <summary>Waits for an InputBox, types answer into it and clicks OK; gives the prompt.</summary>
@@ -155,7 +167,8 @@ Friend Class ProgramRun
 
     ''' <summary>Closes the main window and waits for the program to end.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        Post(Sub() Main.Close())
+        ' A test may have ended the program itself.
+        If Not Main.IsDisposed Then Post(Sub() Main.Close())
         thread.Join(20000)
     End Sub
 End Class
