@@ -1,10 +1,4 @@
 Public Class FindTests
-    Public Sub New()
-        My.Settings.subfolders = True
-        My.Settings.hidden = True
-        My.Settings.exclude = "|"
-    End Sub
-
     <Fact>
     Public Sub FindShowsIdenticalFilesGroupedLargestFirst()
         Using folder As New AudioFolder(), run As New ProgramRun()

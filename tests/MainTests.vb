@@ -49,7 +49,6 @@ Public Class MainTests
 
     <Fact>
     Public Sub ResetOptionsAndLoadAreRefusedDuringAFind()
-        My.Settings.exclude = "|"
         Using folder As New AudioFolder(), run As New ProgramRun()
             run.Act(Sub()
                         run.Main.lbFF.Items.Add(folder.Path)

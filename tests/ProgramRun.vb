@@ -17,6 +17,10 @@ Friend Class ProgramRun
     Public Sub New()
         ' Mono's file dialogs open on the desktop folder and refuse to work without it.
         Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
+        ' Every run starts from the default options, with no folder excluded.
+        My.Settings.subfolders = True
+        My.Settings.hidden = True
+        My.Settings.exclude = "|"
         Dim earlier As List(Of Main) = Application.OpenForms.OfType(Of Main).ToList()
         thread = New Thread(Sub() GetType(Main).Assembly.EntryPoint.Invoke(Nothing, New Object() {New String() {}}))
         thread.SetApartmentState(ApartmentState.STA)

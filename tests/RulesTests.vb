@@ -48,15 +48,12 @@ Public Class RulesTests
             folder.Write("sub/.hidden.mp3", 10, 1)
             folder.Write("sub/shown.mp3", 10, 1)
             Dim subFolder As String = Path.GetDirectoryName(empty)
-            My.Settings.exclude = "|"
-            My.Settings.hidden = True
             Assert.Equal({"shown.mp3"}, Taken(run, Sub() CheckOnly(run, run.Main.cbMP3), Sub() ScanFiles(subFolder, False)))
             Assert.Empty(Taken(run, Sub() CheckOnly(run, run.Main.cbMP3), Sub() ScanFile(Path.Combine(subFolder, ".hidden.mp3"))))
             My.Settings.hidden = False
             Assert.Equal({".hidden.mp3", "shown.mp3"}, Taken(run, Sub() CheckOnly(run, run.Main.cbMP3), Sub() ScanFiles(subFolder, False)))
             Assert.Empty(Taken(run, Sub() CheckOnly(run, run.Main.cbMP3), Sub() ScanFile(empty)))
         End Using
-        My.Settings.hidden = True
     End Sub
 
     <Fact>
@@ -69,7 +66,6 @@ Public Class RulesTests
             My.Settings.exclude = "|" & folder.Path & "|"
             Assert.Empty(Taken(run, Sub() CheckOnly(run, run.Main.cbMP3), Sub() ScanFiles(folder.Path, True)))
         End Using
-        My.Settings.exclude = "|"
     End Sub
 
     <Fact>

@@ -1,10 +1,4 @@
 Public Class SaveLoadTests
-    Public Sub New()
-        My.Settings.subfolders = True
-        My.Settings.hidden = True
-        My.Settings.exclude = "|"
-    End Sub
-
     ''' <summary>Loads a saved result into r through lLoad or Ctrl+L; file Nothing cancels.</summary>
     Private Shared Sub Load(ByVal run As ProgramRun, ByVal r As Result, ByVal open As Action, ByVal file As String)
         run.Post(open)

@@ -1,11 +1,5 @@
 ''' <summary>The drives selector, the folders/files selector, the audio types manager and the options.</summary>
 Public Class SelectorTests
-    Public Sub New()
-        My.Settings.subfolders = True
-        My.Settings.hidden = True
-        My.Settings.exclude = "|"
-    End Sub
-
     ''' <summary>Opens a dialog of the main window by its button and gives it.</summary>
     Private Shared Function Open(Of T As Form)(ByVal run As ProgramRun, ByVal button As Label) As T
         run.Post(Sub() ProgramRun.Click(button))
