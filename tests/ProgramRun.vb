@@ -17,10 +17,6 @@ Friend Class ProgramRun
     Public Sub New()
         ' Mono's file dialogs open on the desktop folder and refuse to work without it.
         Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
-        ' Every run starts from the default options, with no folder excluded.
-        My.Settings.subfolders = True
-        My.Settings.hidden = True
-        My.Settings.exclude = "|"
         Dim earlier As List(Of Main) = Application.OpenForms.OfType(Of Main).ToList()
         thread = New Thread(Sub() GetType(Main).Assembly.EntryPoint.Invoke(Nothing, New Object() {New String() {}}))
         thread.SetApartmentState(ApartmentState.STA)
@@ -29,6 +25,10 @@ Friend Class ProgramRun
         Main = WaitFor(Function() Application.OpenForms.OfType(Of Main).FirstOrDefault(Function(f) f.IsHandleCreated AndAlso f.Visible AndAlso Not earlier.Contains(f)))
         ' Until Mono has tied Main to its thread, Invoke would run the call on the test's own thread.
         WaitFor(Function() Main.InvokeRequired)
+        ' Every run starts from the default options, with no folder excluded, once the start has read them.
+        My.Settings.subfolders = True
+        My.Settings.hidden = True
+        My.Settings.exclude = "|"
     End Sub
 
     ''' <summary>Polls f until it gives something, for 20 seconds at most.</summary>
