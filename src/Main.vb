@@ -372,6 +372,7 @@ Public Class Main
         pDrives.Enabled = False
         pTypes.Enabled = False
         Me.Enabled = True
+        lFind.Capture = False
         ' State from any earlier run is cleared, and the result filter boxes are all re-checked
         ' before the new results load.
         ScannedResult.Clear()

@@ -73,6 +73,20 @@ Public Class FindTests
     End Sub
 
     <Fact>
+    Public Sub StopFindingTakesTheMouseClickThatFollowsAClickOnFindNow()
+        Using run As New ProgramRun()
+            run.Act(Sub() run.Main.rbAll.Checked = True)
+            run.MouseClick(run.Main.lFind)
+            ProgramRun.WaitFor(Function() run.Act(Function() run.Main.lFind.Tag.ToString = "F"))
+            ' Under Mono the label clicked keeps the mouse until the find gives it up.
+            Threading.Thread.Sleep(SystemInformation.DoubleClickTime * 2)
+            run.MouseClick(run.Main.lStop)
+            ProgramRun.WaitFor(Function() run.Act(Function() run.Main.pDrives.Enabled))
+            Assert.Equal("S", run.Act(Function() run.Main.lFind.Tag.ToString))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ClosingDuringAFindAsksAndAnswerNoKeepsTheWindow()
         Using folder As New AudioFolder(), run As New ProgramRun()
             run.Act(Sub()
@@ -86,4 +100,5 @@ Public Class FindTests
             Assert.True(run.Act(Function() run.Main.Visible))
         End Using
     End Sub
+
 End Class

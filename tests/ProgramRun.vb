@@ -69,6 +69,21 @@ Friend Class ProgramRun
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, New Object() {New KeyEventArgs(keyData)})
     End Sub
 
+    ''' <summary>Runs xdotool, which clicks and types on the display as a user does; gives what it prints, or Nothing.</summary>
+    Friend Shared Function Xdotool(ByVal args As String) As String
+        Using p As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim printed As String = p.StandardOutput.ReadToEnd().Trim()
+            p.WaitForExit()
+            Return If(printed = "", Nothing, printed)
+        End Using
+    End Function
+
+    ''' <summary>Clicks a control of the program's with the real mouse.</summary>
+    Friend Sub MouseClick(ByVal c As Control)
+        Dim p As Drawing.Point = Act(Function() c.PointToScreen(New Drawing.Point(20, 20)))
+        Xdotool("mousemove " & p.X & " " & p.Y & " click 1")
+    End Sub
+
     ''' <summary>Moves the mouse onto a control and off it again; gives the colours watched takes on and off it.</summary>
     Friend Shared Function Hover(ByVal c As Control, ByVal watched As Control) As Drawing.Color()
         Dim flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
