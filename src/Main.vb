@@ -9,7 +9,7 @@ Public Class Main
         If Not startPath Like "*Debug" Then On Error Resume Next
         If lFind.Tag.ToString = "F" Then
             ' Any answer other than Yes, Cancel included, keeps the form open.
-            If MsgBox("SytaVex Duplicate MP3 Finder is finding the duplicate audio now, are you sure you want to exit it?", vbQuestion + vbYesNoCancel) <> MsgBoxResult.Yes Then e.Cancel = True
+            If MsgBox("SytaVex Duplicate MP3 Finder is finding the duplicate audio now, are you sure you want to exit it?", vbQuestion + vbYesNoCancel) <> MsgBoxResult.Yes Then e.Cancel = True Else End
         End If
     End Sub
 

@@ -1,3 +1,5 @@
+Imports System.Runtime.InteropServices
+
 Public Class FindTests
     <Fact>
     Public Sub FindShowsIdenticalFilesGroupedLargestFirst()
@@ -101,4 +103,52 @@ Public Class FindTests
         End Using
     End Sub
 
+    <StructLayout(LayoutKind.Sequential, Size:=192)>
+    Private Structure XClientMessageEvent
+        Dim type As Integer
+        Dim serial As IntPtr
+        Dim sendEvent As Integer
+        Dim display As IntPtr
+        Dim window As IntPtr
+        Dim messageType As IntPtr
+        Dim format As Integer
+        Dim data0 As IntPtr
+        Dim data1 As IntPtr
+    End Structure
+
+    Private Declare Function XOpenDisplay Lib "libX11.so.6" (ByVal name As IntPtr) As IntPtr
+    Private Declare Function XInternAtom Lib "libX11.so.6" (ByVal display As IntPtr, ByVal name As String, ByVal onlyIfExists As Boolean) As IntPtr
+    Private Declare Function XSendEvent Lib "libX11.so.6" (ByVal display As IntPtr, ByVal window As IntPtr, ByVal propagate As Boolean, ByVal mask As IntPtr, ByRef e As XClientMessageEvent) As Integer
+    Private Declare Function XCloseDisplay Lib "libX11.so.6" (ByVal display As IntPtr) As Integer
+
+    ''' <summary>Asks a window to close, as a window manager's close button does.</summary>
+    Private Shared Sub CloseWindow(ByVal window As String)
+        Dim display As IntPtr = XOpenDisplay(IntPtr.Zero)
+        Dim e As New XClientMessageEvent With {.type = 33, .window = New IntPtr(Long.Parse(window)), .format = 32,
+            .messageType = XInternAtom(display, "WM_PROTOCOLS", False), .data0 = XInternAtom(display, "WM_DELETE_WINDOW", False)}
+        XSendEvent(display, e.window, False, IntPtr.Zero, e)
+        XCloseDisplay(display)
+    End Sub
+
+    <Fact>
+    Public Sub ClosingDuringAFindAndAnsweringYesEndsTheProgram()
+        ' The windows that the tests' own runs leave on the display are not the program's.
+        Dim left As String() = If(ProgramRun.Xdotool("search --onlyvisible --name SytaVex"), "").Split(CChar(vbLf))
+        Dim shown = Function(name As String) ProgramRun.WaitFor(Function() ProgramRun.Xdotool("search --onlyvisible --name " & name)?.Split(CChar(vbLf)).Except(left).FirstOrDefault())
+        Using program As Diagnostics.Process = Diagnostics.Process.Start("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SytaVexDuplicateMP3Finder.exe") & """")
+            Try
+                Dim window As String = shown("""^SytaVex Duplicate MP3 Finder$""")
+                ' With the mouse off the window, the keys go to it: All Drives, then Find, whose scan of this
+                ' machine's drives outlasts the test.
+                ProgramRun.Xdotool("mousemove 0 0 windowfocus --sync " & window & " key alt+a F5")
+                Threading.Thread.Sleep(1000)
+                CloseWindow(window)
+                Dim question As String = shown("^SytaVexDuplicateMP3Finder$")
+                ProgramRun.Xdotool("windowfocus --sync " & question & " key Return")
+                Assert.True(program.WaitForExit(10000))
+            Finally
+                If Not program.HasExited Then program.Kill()
+            End Try
+        End Using
+    End Sub
 End Class
