@@ -80,7 +80,8 @@ Public Class FindTests
             run.Act(Sub() run.Main.rbAll.Checked = True)
             run.MouseClick(run.Main.lFind)
             ProgramRun.WaitFor(Function() run.Act(Function() run.Main.lFind.Tag.ToString = "F"))
-            ' Under Mono the label clicked keeps the mouse until the find gives it up.
+            ' Apart enough not to be a double-click; under Mono this click goes to whichever label
+            ' still holds the mouse.
             Threading.Thread.Sleep(SystemInformation.DoubleClickTime * 2)
             run.MouseClick(run.Main.lStop)
             ProgramRun.WaitFor(Function() run.Act(Function() run.Main.pDrives.Enabled))
