@@ -52,7 +52,7 @@ Friend Module SelfService
         If scannedFolders Mod 99 = 0 Then Main.lPrompt.Text = "Scanning in " & path & "..."
         If Main.lFind.Tag.ToString = "S" Then Exit Sub
         For Each e In My.Settings.exclude.ToLower.Split("|")
-            If (path.ToLower & "\") Like (e & "\*") Then Exit Sub
+            If e.Length > 0 Then If (path.ToLower & "\") Like (e & "\*") Then Exit Sub
         Next
         Dim di As New IO.DirectoryInfo(path)
         If di Is Nothing Then Exit Sub
@@ -121,7 +121,7 @@ ADD:            If Not ScannedResult.ContainsKey(f.Length) Then _
         Dim f As IO.FileInfo = New IO.FileInfo(one)
         If f Is Nothing Then Exit Sub
         For Each e In My.Settings.exclude.ToLower.Split("|")
-            If (f.DirectoryName.ToLower & "\") Like (e & "\*") Then Exit Sub
+            If e.Length > 0 Then If (f.DirectoryName.ToLower & "\") Like (e & "\*") Then Exit Sub
         Next
         scannedFiles += 1
         scannedSize += f.Length
@@ -171,6 +171,7 @@ ADD:    If Not ScannedResult.ContainsKey(f.Length) Then _
         Dim md5Files As New Dictionary(Of String, List(Of String))
         For Each fileKey In kvpFiles.Value
             If FileIO.FileSystem.FileExists(fileKey) Then
+                Err.Clear()
                 Dim file As New IO.FileStream(fileKey, _
                                               IO.FileMode.Open, _
                                               IO.FileAccess.Read, _
@@ -179,6 +180,8 @@ ADD:    If Not ScannedResult.ContainsKey(f.Length) Then _
                 md5.ComputeHash(file)
                 hash = md5.Hash
                 file.Close()
+                ' A file that could not be read has no hash of its own and joins no group.
+                If Err.Number <> 0 Then Continue For
                 Dim sb As New Text.StringBuilder
                 For Each b In hash
                     sb.Append(String.Format("{0:X2}", b))

@@ -65,6 +65,11 @@ Public Class RulesTests
             Assert.Empty(Taken(run, Sub() CheckOnly(run, run.Main.cbMP3), Sub() ScanFile(Path.Combine(copy, "a.mp3"))))
             My.Settings.exclude = "|" & folder.Path & "|"
             Assert.Empty(Taken(run, Sub() CheckOnly(run, run.Main.cbMP3), Sub() ScanFiles(folder.Path, True)))
+            ' A folder named as a network share is not taken for the empty entries around the list.
+            Directory.SetCurrentDirectory(folder.Path)
+            folder.Write("\\srv/e.mp3", 10, 1)
+            Assert.Equal({"e.mp3"}, Taken(run, Sub() CheckOnly(run, run.Main.cbMP3), Sub() ScanFiles("\\srv", True)))
+            Directory.SetCurrentDirectory(AppContext.BaseDirectory)
         End Using
     End Sub
 
@@ -74,9 +79,12 @@ Public Class RulesTests
             Dim files As New List(Of String) From {
                 folder.Write("p1.mp3", 100, 5), folder.Write("p2.mp3", 100, 5),
                 folder.Write("q1.mp3", 100, 6), folder.Write("q2.mp3", 100, 6), folder.Write("r.mp3", 100, 7)}
+            ' r.mp3 is locked while it is compared, so it has no hash of its own to join a group with.
             Dim groups = run.Act(Function()
                                      ComparedResult.Clear()
-                                     CompareFiles(New KeyValuePair(Of Long, List(Of String))(100, files))
+                                     Using New FileStream(files(4), FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+                                         CompareFiles(New KeyValuePair(Of Long, List(Of String))(100, files))
+                                     End Using
                                      Return ComparedResult.ToDictionary(Function(p) p.Key, Function(p) p.Value.Select(Function(f) Path.GetFileName(f)).ToArray())
                                  End Function)
             Assert.Equal(2, groups.Count)
