@@ -324,8 +324,10 @@ Public Class Main
         cbCD.Checked = True
         cbNetwork.Checked = True
         ' cbAll is cleared before the boxes are set. Clearing it afterwards would run
-        ' cbAll_CheckedChanged and uncheck every type.
+        ' cbAll_CheckedChanged and uncheck every type. With cbOthers unchecked first, not all types
+        ' are on, so cbAll stays cleared after the reset.
         cbAll.Checked = False
+        cbOthers.Checked = False
         cbMP3.Checked = True
         cbWMA.Checked = True
         cbWAV.Checked = True
@@ -339,8 +341,6 @@ Public Class Main
         cbAIFF.Checked = True
         cbReal.Checked = True
         cbFLAC.Checked = True
-        ' With cbOthers unchecked, not all types are on, so cbAll stays cleared after the reset.
-        cbOthers.Checked = False
     End Sub
 
     Private Sub lFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lFind.Click
@@ -486,6 +486,8 @@ Public Class Main
         Dim ok As Boolean = False
         For Each pair In finalResult
             For Each p In pair.Value
+                ' A file gone since the compare is left out, so f never keeps the previous file.
+                If Not IO.File.Exists(p) Then Continue For
                 Dim f As IFile = CType(New FileSystemObjectClass().GetFile(p), IFile)
                 Dim l As ListViewItem = Result.tlv.Items.Add(f.Name)
                 ' The tag stores "key|path", so the result form can recover both the group key and
