@@ -58,11 +58,8 @@ Public Class FindTests
     <Fact>
     Public Sub StopEndsTheFindBeforeTheNextListedItem()
         Using folder As New AudioFolder(), other As New AudioFolder(), run As New ProgramRun()
-            run.Act(Sub()
-                        scannedFiles = 0
-                        run.Main.lbFF.Items.AddRange({folder.Path, other.Path})
-                        run.Main.rbFF.Checked = True
-                    End Sub)
+            run.ListEntries(folder.Path, other.Path)
+            run.Act(Sub() scannedFiles = 0)
             ' lVirtual starts a find when none runs; F6 is taken while the find scans.
             run.Post(Sub() ProgramRun.Click(run.Main.lVirtual))
             run.Post(Sub() run.Key(Keys.F6))
@@ -92,10 +89,7 @@ Public Class FindTests
     <Fact>
     Public Sub ClosingDuringAFindAsksAndAnswerNoKeepsTheWindow()
         Using folder As New AudioFolder(), run As New ProgramRun()
-            run.Act(Sub()
-                        run.Main.lbFF.Items.Add(folder.Path)
-                        run.Main.rbFF.Checked = True
-                    End Sub)
+            run.ListEntries(folder.Path)
             run.Post(Sub() ProgramRun.Click(run.Main.lFind))
             run.Post(Sub() run.Main.Close())
             Assert.StartsWith("SytaVex Duplicate MP3 Finder is finding", run.AnswerMsgBox("No"))

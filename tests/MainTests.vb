@@ -50,10 +50,7 @@ Public Class MainTests
     <Fact>
     Public Sub ResetOptionsAndLoadAreRefusedDuringAFind()
         Using folder As New AudioFolder(), run As New ProgramRun()
-            run.Act(Sub()
-                        run.Main.lbFF.Items.Add(folder.Path)
-                        run.Main.rbFF.Checked = True
-                    End Sub)
+            run.ListEntries(folder.Path)
             For Each refusal In {New KeyValuePair(Of Keys, String)(Keys.Control Or Keys.R, "reset current conditions to default"),
                                  New KeyValuePair(Of Keys, String)(Keys.F7, "change the options"),
                                  New KeyValuePair(Of Keys, String)(Keys.Control Or Keys.L, "load result from file")}

@@ -158,16 +158,21 @@ Friend Class ProgramRun
                 End Function)
     End Sub
 
-    ''' <summary>
-    ''' Finds over the listed folders and files as a user does (rbFF, then Find Now!) and gives the
-    ''' Result window once it shows.
-    ''' </summary>
-    Friend Function FindIn(ByVal ParamArray entries() As String) As Result
+    ''' <summary>Lists the folders and files to find over, and chooses that mode (rbFF).</summary>
+    Friend Sub ListEntries(ByVal ParamArray entries() As String)
         Act(Sub()
                 Main.lbFF.Items.Clear()
                 Main.lbFF.Items.AddRange(entries)
                 Main.rbFF.Checked = True
             End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Finds over the listed folders and files as a user does (rbFF, then Find Now!) and gives the
+    ''' Result window once it shows.
+    ''' </summary>
+    Friend Function FindIn(ByVal ParamArray entries() As String) As Result
+        ListEntries(entries)
         Post(Sub() Click(Main.lFind))
         Return Window(Of Result)()
     End Function

@@ -60,9 +60,8 @@ Public Class SelectorTests
     <Fact>
     Public Sub TypeAddedInTheManagerIsFoundUnderAllOtherAudioUntilRemoved()
         Using folder As New AudioFolder(), run As New ProgramRun()
+            run.ListEntries(folder.Path)
             run.Act(Sub()
-                        run.Main.lbFF.Items.Add(folder.Path)
-                        run.Main.rbFF.Checked = True
                         run.Main.cbAll.Checked = True
                         run.Main.cbAll.Checked = False
                         run.Main.cbOthers.Checked = True
@@ -93,10 +92,7 @@ Public Class SelectorTests
     Public Sub OptionsChangeWhatAFindTakes()
         Using folder As New AudioFolder(), run As New ProgramRun()
             folder.Write(".b3.wav", 20000, 1)
-            run.Act(Sub()
-                        run.Main.lbFF.Items.Add(folder.Path)
-                        run.Main.rbFF.Checked = True
-                    End Sub)
+            run.ListEntries(folder.Path)
             Dim o As Options = Open(Of Options)(run, run.Main.lOpt)
             o.fbd.SelectedPath = Path.Combine(folder.Path, "copy")
             run.Post(Sub() o.bAdd.PerformClick())
