@@ -197,7 +197,7 @@ Public Class Main
         End Select
     End Sub
 
-    Private Sub cmsHelp_ItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles cmsMore.ItemClicked
+    Private Sub cmsMore_ItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles cmsMore.ItemClicked
         If Not startPath Like "*Debug" Then On Error Resume Next
         cmsMore.Visible = False
         Select Case e.ClickedItem.Name
