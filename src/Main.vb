@@ -483,7 +483,7 @@ Public Class Main
         finalResult = New SortedDictionary(Of String, List(Of String))(ComparedResult, scanComparer)
         ComparedResult.Clear()
         lPrompt.Text = "Loading the result..."
-        Dim ok As Boolean = False
+        Dim green As Boolean = False
         For Each pair In finalResult
             For Each p In pair.Value
                 ' A file gone since the compare is left out, so f never keeps the previous file.
@@ -493,9 +493,9 @@ Public Class Main
                 ' The tag stores "key|path", so the result form can recover both the group key and
                 ' the file.
                 l.Tag = pair.Key & "|" & p
-                ' ok flips after each group, so every other group is drawn green. The first group
+                ' green flips after each group, so every other group is drawn green. The first group
                 ' keeps the default colour.
-                If ok Then l.ForeColor = Color.FromArgb(0, 153, 0)
+                If green Then l.ForeColor = Color.FromArgb(0, 153, 0)
                 l.SubItems.Add(f.ParentFolder.Path)
                 l.SubItems.Add(IntelligentSize(Int(pair.Key)))
                 ' A group's key is added once per file, every copy included. For example, a group
@@ -504,7 +504,7 @@ Public Class Main
                 l.SubItems.Add(f.Type)
                 l.SubItems.Add(f.DateLastModified.ToString)
             Next
-            ok = Not ok
+            green = Not green
         Next
         lPrompt.Text = "Done!"
         With Result

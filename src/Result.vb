@@ -43,19 +43,19 @@ Public Class Result
             If Not finalResult.ContainsKey(key) Then finalResult.Add(key, New List(Of String))
             finalResult(key).Add(p)
         Next
-        Dim ok As Boolean = False
+        Dim green As Boolean = False
         For Each pair In finalResult
             For Each p In pair.Value
                 Dim f As IFile = CType(New FileSystemObjectClass().GetFile(p), IFile)
                 Dim l As ListViewItem = tlv.Items.Add(f.Name)
                 l.Tag = pair.Key & "|" & p
-                If ok Then l.ForeColor = Color.FromArgb(0, 153, 0)
+                If green Then l.ForeColor = Color.FromArgb(0, 153, 0)
                 l.SubItems.Add(f.ParentFolder.Path)
                 l.SubItems.Add(IntelligentSize(Int(pair.Key)))
                 l.SubItems.Add(f.Type)
                 l.SubItems.Add(f.DateLastModified.ToString)
             Next
-            ok = Not ok
+            green = Not green
         Next
         lSFound.Text = Summary(tlv.Items)
         lSFiltered.Text = lSFound.Text
