@@ -419,7 +419,7 @@ Public Class Main
             scannedFolders += selectedFolders.Count - folderCount
             For Each ff In lbFF.Items
                 If FileIO.FileSystem.DirectoryExists(ff.ToString) Then
-                    With CType(New FileSystemObjectClass().GetFolder(ff.ToString), IFolder)
+                    With New FileSystemObjectClass().GetFolder(ff.ToString)
                         scannedSize += CLng(.Size)
                         ' The subfolders option applies only to listed folders. Drives are always
                         ' scanned recursively.
@@ -477,10 +477,9 @@ Public Class Main
         ScannedResult.Clear()
         lPrompt.Text = "Finished comparing files."
         lPrompt.Text = "Sorting the result..."
-        Dim scanComparer As IComparer(Of String) = New DescComparer()
         ' finalResult is rebuilt with DescComparer ordering its keys. Each key is later read as a
         ' byte size through Int(pair.Key).
-        finalResult = New SortedDictionary(Of String, List(Of String))(ComparedResult, scanComparer)
+        finalResult = New SortedDictionary(Of String, List(Of String))(ComparedResult, New DescComparer())
         ComparedResult.Clear()
         lPrompt.Text = "Loading the result..."
         Dim green As Boolean = False
@@ -488,7 +487,7 @@ Public Class Main
             For Each p In pair.Value
                 ' A file gone since the compare is left out, so f never keeps the previous file.
                 If Not IO.File.Exists(p) Then Continue For
-                Dim f As IFile = CType(New FileSystemObjectClass().GetFile(p), IFile)
+                Dim f As IFile = New FileSystemObjectClass().GetFile(p)
                 Dim l As ListViewItem = Result.tlv.Items.Add(f.Name)
                 ' The tag stores "key|path", so the result form can recover both the group key and
                 ' the file.

@@ -46,7 +46,7 @@ Public Class Result
         Dim green As Boolean = False
         For Each pair In finalResult
             For Each p In pair.Value
-                Dim f As IFile = CType(New FileSystemObjectClass().GetFile(p), IFile)
+                Dim f As IFile = New FileSystemObjectClass().GetFile(p)
                 Dim l As ListViewItem = tlv.Items.Add(f.Name)
                 l.Tag = pair.Key & "|" & p
                 If green Then l.ForeColor = Color.FromArgb(0, 153, 0)
