@@ -60,8 +60,7 @@ Friend Module SelfService
         scannedFolders += 1
         scannedFiles += fis.Length
         For Each f In fis
-            If f Is Nothing Then
-            Else
+            If f IsNot Nothing Then
                 If My.Settings.hidden Then If (f.Attributes And IO.FileAttributes.Hidden) > 0 Then Continue For
                 If f.Length < 1 Then Continue For
                 Dim ext As String = f.Extension.ToLower & "."
@@ -108,8 +107,7 @@ ADD:            If Not ScannedResult.ContainsKey(f.Length) Then _
         Application.DoEvents()
         If subFolders Then
             For Each d In di.GetDirectories()
-                If d Is Nothing Then
-                Else
+                If d IsNot Nothing Then
                     ScanFiles(d.FullName, subFolders)
                 End If
             Next
