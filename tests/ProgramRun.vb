@@ -173,6 +173,11 @@ Friend Class ProgramRun
     ''' </summary>
     Friend Function FindIn(ByVal ParamArray entries() As String) As Result
         ListEntries(entries)
+        Return Find()
+    End Function
+
+    ''' <summary>Clicks Find Now! and gives the Result window once it shows.</summary>
+    Friend Function Find() As Result
         Post(Sub() Click(Main.lFind))
         Return Window(Of Result)()
     End Function

@@ -8,8 +8,7 @@ Public Class SelectorTests
 
     ''' <summary>Finds over Main's listed folders and files and gives the rows' names, then closes the result.</summary>
     Private Shared Function Found(ByVal run As ProgramRun) As String()
-        run.Post(Sub() ProgramRun.Click(run.Main.lFind))
-        Dim r As Result = run.Window(Of Result)()
+        Dim r As Result = run.Find()
         Found = run.Rows(r).Select(Function(row) row.Split("|"c)(0)).ToArray()
         run.Close(r)
     End Function
